@@ -70,7 +70,7 @@ Public Class Form2
             ' Set the envelope items and default item
             CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(2, "0x3579ADEF (Bell Fade)", &H3579ADEFUI))
             CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(1, "0x112248F8 (Pluck 1)", &H112248F8UI))
-            CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(1, "0x0001238F (Pluck 2)", &H1238UI))
+            CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(1, "0x0001238F (Pluck 2)", &H1238FUI))
             CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(2, "0x00000000F (Pizzicato)", &HFUI))
             CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(2, "0xFFFFFFFF (Full On)", &HFFFFFFFFUI))
             CA_ComboBox_Envelope(CurCombo).Items.Add(New ComboItem_S(1, "0xFDB97531 (Reverse)", &HFDB97531UI))

@@ -175,7 +175,8 @@ Public Class Form_Main
 
 
 
-        OpenFileDialog1.ShowDialog()
+        ' A cancelled dialog raises no error of its own, so one is raised for the handler above.
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Err.Raise(32755)
         On Error GoTo 0
 
         ' This loop runs once. Each path leaves with Exit Do, so a successful load never falls

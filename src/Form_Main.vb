@@ -185,7 +185,7 @@ Public Class Form_Main
             On Error GoTo error_reading
             SourceData = My.Computer.FileSystem.ReadAllBytes(OpenFileDialog1.FileName)
             On Error GoTo 0
-            GLB_working_directory = OpenFileDialog1.FileName
+            GLB_working_directory = System.IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
             ConsolePrint("Loaded " & OpenFileDialog1.FileName)
             EnableMIDIFileControls()
             ' The order matters. Parsing fills GLB_notes, processing pairs and sorts them, and
@@ -1366,7 +1366,7 @@ error_reading:
         SaveFileDialog1.Filter = "HDMF Binart (*.bin)|*.bin|All Files (*.*)|*.*"
 
         If (SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            GLB_working_directory = SaveFileDialog1.FileName
+            GLB_working_directory = System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName)
             On Error GoTo error_saving
             ' False replaces any existing file rather than appending to it.
             My.Computer.FileSystem.WriteAllBytes(SaveFileDialog1.FileName, HDMFBinaryData, False)

@@ -70,6 +70,7 @@ Public Class JobTests
         Dim fileName = Path.Combine(Folder, "song.bin")
         Answer(Main.SaveFileDialog1, fileName)
         Press(Main.Button_SaveHDMFBinary)
+        Assert.Equal(Folder, Main.SaveFileDialog1.InitialDirectory)
         Assert.Contains("Saved " & fileName, Log)
         Assert.Equal(MakeSpin(), File.ReadAllBytes(fileName))
 

@@ -6,7 +6,6 @@ Public Class JobTests
 
     ''' <summary>Track "Lead": C5 then A5, each a quarter note at velocity 100.</summary>
     Private Shared ReadOnly SONG As Byte() = Midi(TEMPO.Concat({0, &HFF, 3, 4, 76, 101, 97, 100, 0, &H90, 60, 100, 96, &H80, 60, 0, 0, &H90, 69, 100, 96, &H80, 69, 0}).ToArray())
-    Private Shared ReadOnly SONG_BYTES As Byte() = {&H2, &HEF, &HAD, &H79, &H35, &HFF, 0, &H1, &H6, &HC, &H32, &H32, &H1, &HB8, &HC, &H32, &HFF}
 
     <Fact>
     Public Sub Start()

@@ -15,6 +15,9 @@ Public MustInherit Class ProgramTest
     ''' <summary>Set Tempo to 500000 microseconds per quarter note; at PPQN 96 a quarter note (96 ticks) is 50 HDMF ticks.</summary>
     Protected Shared ReadOnly TEMPO As Integer() = {0, &HFF, &H51, 3, &H7, &HA1, &H20}
 
+    ''' <summary>The HDMF bytes of C5 then A5, each a quarter note at velocity 100, with the default configuration.</summary>
+    Protected Shared ReadOnly SONG_BYTES As Byte() = {&H2, &HEF, &HAD, &H79, &H35, &HFF, 0, &H1, &H6, &HC, &H32, &H32, &H1, &HB8, &HC, &H32, &HFF}
+
     Protected ReadOnly Main As Form_Main
     Protected ReadOnly Config As Form2
     Protected ReadOnly Folder As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())

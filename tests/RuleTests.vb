@@ -26,7 +26,7 @@ Public Class RuleTests
         Assert.Contains("250000 microsec/quarter note (240 BPM) [Ignored]", Log)
         Assert.DoesNotContain("Unexpected", Log)
         Assert.DoesNotContain("Warning", Log)
-        Assert.Equal(INSTRUMENT_0.Concat({0, &H1, &H6, &HC, &H32, &H32, &H1, &HB8, &HC, &H32, &HFF}), MakeSpin())
+        Assert.Equal(SONG_BYTES, MakeSpin())
     End Sub
 
     <Fact>

@@ -330,7 +330,7 @@ error_reading:
 
         GLB_song.midi_tempo_found = False
         'Default to 120 BPM music
-        GLB_song.midi_tempo_microsec_per_quarternote = 8333
+        GLB_song.midi_tempo_microsec_per_quarternote = 500000
 
 
         current_track = 0
@@ -1145,7 +1145,7 @@ error_reading:
             Else
                 'Include the note
                 'Get duration
-                'Assumes tempo set for whole song at 8333 microseconds per clock and TMR1 setting 16 gives 0.476ms per clock
+                'Assumes one tempo for the whole song and TMR1 setting 16 gives 0.476ms per clock
                 'or 20.79% of the MIDI time
                 'Get current event time
                 'TMR1 ticks = microseconds of music / 476.0

@@ -84,6 +84,15 @@ Public Class RuleTests
     End Sub
 
     <Fact>
+    Public Sub SpinDefaultTempo()
+        ' With no Set Tempo event the song plays at the MIDI default, 500000 microseconds a quarter note.
+        LoadFile(Midi(TEMPO.Concat(Note(0, 96)).ToArray(), Note(96, 192, 69)))
+        Dim withTempo = MakeSpin()
+        LoadFile(Midi(Note(0, 96), Note(96, 192, 69)))
+        Assert.Equal(withTempo, MakeSpin())
+    End Sub
+
+    <Fact>
     Public Sub SpinChannels()
         ' Three notes at once, then one 25 ticks later while the first three still sound.
         LoadFile(Midi(TEMPO.Concat(Note(0, 96)).ToArray(), Note(0, 96), Note(0, 96), Note(48, 96)))

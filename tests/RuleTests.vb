@@ -85,11 +85,10 @@ Public Class RuleTests
 
     <Fact>
     Public Sub SpinDefaultTempo()
-        ' With no Set Tempo event the song plays at the MIDI default, 500000 microseconds a quarter note.
-        LoadFile(Midi(TEMPO.Concat(Note(0, 96)).ToArray(), Note(96, 192, 69)))
-        Dim withTempo = MakeSpin()
-        LoadFile(Midi(Note(0, 96), Note(96, 192, 69)))
-        Assert.Equal(withTempo, MakeSpin())
+        ' With no Set Tempo event the song plays at the MIDI default, 500000 microseconds a quarter
+        ' note: the same bytes as the job tests' song, which sets that tempo.
+        LoadFile(Midi(Note(0, 96).Concat(Note(0, 96, 69)).ToArray()))
+        Assert.Equal(SONG_BYTES, MakeSpin())
     End Sub
 
     <Fact>

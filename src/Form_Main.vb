@@ -873,13 +873,12 @@ error_reading:
             End If
         Next
 
-        ' After this call GLB_notes holds only note-on entries in time order, but GLB_num_notes
-        ' still counts every parsed event.
+        ' After this call GLB_notes holds only note-on entries in time order, and GLB_num_notes
+        ' counts them.
         SortNotes()
 
         ConsolePrint("Finalized Note List:", True)
 
-        ' The bound comes from the array because GLB_num_notes no longer matches its length.
         For cntr_long_1 = 0 To GetUpper(GLB_notes) - 1
             If (GLB_notes(cntr_long_1).midi_note_on = True) Then
 
@@ -930,6 +929,7 @@ error_reading:
     '    
     'Param Changes: 
     '   GLB_notes: Sorted into correct order
+    '   GLB_num_notes: Set to number of notes in array
     '      
     '*************************************************************************************************
     Public Sub SortNotes()
@@ -951,6 +951,7 @@ error_reading:
 
         'Resize the array to exclude the removed entries
         Array.Resize(GLB_notes, num_valid_notes)
+        GLB_num_notes = num_valid_notes
 
         'Sort array
         Array.Sort(GLB_notes, x)

@@ -107,6 +107,9 @@ Public Class JobTests
     <Fact>
     Public Sub ConsoleAndOptions()
         LoadFile(SONG)
+        ' Loading has processed the notes once already; a second pass counts the two note-ons left.
+        Press(Main.Button_ProcessNotes)
+        Assert.Contains("Processing 2 note events...", Log)
         Press(Main.Button_ClearLog)
         Assert.Equal("", Log)
         Assert.False(Main.CheckBox_LogSourceData.Enabled)

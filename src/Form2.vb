@@ -103,7 +103,7 @@ Public Class Form2
         For CurInstrument = 0 To NUM_TRACKS - 1
             ' Set the info label to indicate no track info, default to track enable
             CA_Label_TrackInfo(CurInstrument).Text = "<No track data>"
-            CA_CheckBox_TrackEnable(0).Checked = True
+            CA_CheckBox_TrackEnable(CurInstrument).Checked = True
         Next
 
         ' set global channel transpose

@@ -6,7 +6,7 @@ Public Class Form_About
         label_version.Text = "Version " & _
         Format(My.Application.Info.Version.Major) & "." & _
         Format(My.Application.Info.Version.Minor) & "." & _
-        Format(My.Application.Info.Version.Revision)
+        Format(My.Application.Info.Version.Build)
 
         ' AppendText still works on a read-only box. Load fires once per form instance, so the
         ' history is never appended twice.

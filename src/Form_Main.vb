@@ -101,7 +101,7 @@ Public Class Form_Main
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Populate title bar with additional version inforamtion
-        Label_Version.Text = "Version " & Format(My.Application.Info.Version.Major, "") & "." & Format(My.Application.Info.Version.Minor, "") & "." & Format(My.Application.Info.Version.Revision, "")
+        Label_Version.Text = "Version " & Format(My.Application.Info.Version.Major, "") & "." & Format(My.Application.Info.Version.Minor, "") & "." & Format(My.Application.Info.Version.Build, "")
 
         Dim first_avaialable_serial_port As Boolean
 

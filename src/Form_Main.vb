@@ -1455,67 +1455,71 @@ error_saving:
             GLB_serial_info.send_extra_stop = False
         End If
 
-        SerialPort1.Open()
+        Try
+            SerialPort1.Open()
 
-        SerialPort1.Write(xmit_array_5, 0, 4)
-        '512 bytes available
-        If ((4 + bytes_to_go) <= 512) Then
-            GLB_serial_info.tx_index = bytes_to_go
-            SerialPort1.Write(HDMFBinaryData, 0, bytes_to_go)
-        Else
-            ' 0x1FC = 508 bytes, so with the 4-byte header the first chunk totals 512.
-            GLB_serial_info.tx_index = &H1FC
-            SerialPort1.Write(HDMFBinaryData, 0, HANDSHAKE_CHUNK_SIZE - MSG_HEADER_SIZE)
-        End If
+            SerialPort1.Write(xmit_array_5, 0, 4)
+            '512 bytes available
+            If ((4 + bytes_to_go) <= 512) Then
+                GLB_serial_info.tx_index = bytes_to_go
+                SerialPort1.Write(HDMFBinaryData, 0, bytes_to_go)
+            Else
+                ' 0x1FC = 508 bytes, so with the 4-byte header the first chunk totals 512.
+                GLB_serial_info.tx_index = &H1FC
+                SerialPort1.Write(HDMFBinaryData, 0, HANDSHAKE_CHUNK_SIZE - MSG_HEADER_SIZE)
+            End If
 
-        ' ReadTimeout is in milliseconds. MAX_NOTES gives a 1000 ms wait for each acknowledgement.
-        SerialPort1.ReadTimeout = MAX_NOTES
-        complete_flag = False
-        While (complete_flag = False)
+            ' ReadTimeout is in milliseconds. MAX_NOTES gives a 1000 ms wait for each acknowledgement.
+            SerialPort1.ReadTimeout = MAX_NOTES
+            complete_flag = False
+            While (complete_flag = False)
 
-            Try
-                ' Each '*' from the player requests the next chunk. Any other character ends the
-                ' transfer.
-                serial_string = Chr(SerialPort1.ReadChar())
-                If (serial_string Is Nothing) = False Then
-                    If ((Mid(serial_string, 1, 1)) = "*") Then
-                        bytes_to_go = GLB_serial_info.tx_size - GLB_serial_info.tx_index
-                        If bytes_to_go = 0 Then
-                            ConsolePrint("Send complete.")
-                            complete_flag = True
+                Try
+                    ' Each '*' from the player requests the next chunk. Any other character ends the
+                    ' transfer.
+                    serial_string = Chr(SerialPort1.ReadChar())
+                    If (serial_string Is Nothing) = False Then
+                        If ((Mid(serial_string, 1, 1)) = "*") Then
+                            bytes_to_go = GLB_serial_info.tx_size - GLB_serial_info.tx_index
+                            If bytes_to_go = 0 Then
+                                ConsolePrint("Send complete.")
+                                complete_flag = True
 
-                        ElseIf bytes_to_go <= 512 Then
-                            SerialPort1.Write(HDMFBinaryData, GLB_serial_info.tx_index, bytes_to_go)
-                            GLB_serial_info.tx_index = GLB_serial_info.tx_index + bytes_to_go
-                            'Determines if the extra stop byte is unsent and transmits it if so
-                            If (GLB_serial_info.send_extra_stop = True) Then
-                                esc_out(0) = &HFF
-                                SerialPort1.Write(esc_out, 0, 1)
+                            ElseIf bytes_to_go <= 512 Then
+                                SerialPort1.Write(HDMFBinaryData, GLB_serial_info.tx_index, bytes_to_go)
+                                GLB_serial_info.tx_index = GLB_serial_info.tx_index + bytes_to_go
+                                'Determines if the extra stop byte is unsent and transmits it if so
+                                If (GLB_serial_info.send_extra_stop = True) Then
+                                    esc_out(0) = &HFF
+                                    SerialPort1.Write(esc_out, 0, 1)
+                                End If
+                            Else
+                                SerialPort1.Write(HDMFBinaryData, GLB_serial_info.tx_index, HANDSHAKE_CHUNK_SIZE)
+                                GLB_serial_info.tx_index = GLB_serial_info.tx_index + HANDSHAKE_CHUNK_SIZE
                             End If
                         Else
-                            SerialPort1.Write(HDMFBinaryData, GLB_serial_info.tx_index, HANDSHAKE_CHUNK_SIZE)
-                            GLB_serial_info.tx_index = GLB_serial_info.tx_index + HANDSHAKE_CHUNK_SIZE
+                            ConsolePrint("  Err: Unexpected data receieved from live player.")
+                            ConsolePrint("       Transmission aborted.")
+                            complete_flag = True
                         End If
-                    Else
-                        ConsolePrint("  Err: Unexpected data receieved from live player.")
-                        ConsolePrint("       Transmission aborted.")
-                        complete_flag = True
                     End If
-                End If
 
 
-            Catch ex As TimeoutException
-                ConsolePrint("  Err: Timed out (no ack received).")
-                complete_flag = True
+                Catch ex As TimeoutException
+                    ConsolePrint("  Err: Timed out (no ack received).")
+                    complete_flag = True
 
-            End Try
+                End Try
 
 
-        End While
+            End While
+        Finally
+            ' A read or write that fails other than by timing out still closes the port and
+            ' restores the user's setting before its error goes on.
+            SerialPort1.Close()
 
-        SerialPort1.Close()
-
-        CheckBox_Force6Byte.Checked = send_force6Byte_state
+            CheckBox_Force6Byte.Checked = send_force6Byte_state
+        End Try
     End Sub
 
     Private Sub SerialPort1_()

@@ -3,7 +3,7 @@ Public Class Form_About
     Private Sub Form_About_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Extract the version number from the assembly
-        label_version.Text = "Version " & _
+        Label_Version.Text = "Version " & _
         Format(My.Application.Info.Version.Major) & "." & _
         Format(My.Application.Info.Version.Minor) & "." & _
         Format(My.Application.Info.Version.Build)

@@ -89,7 +89,7 @@ Public Class Form_Main
     ''' </summary>
     Dim GLB_note_names() As String = {"C", "C#", "D", "D#", "E", "F", "F#", "G", "G#", "A", "A#", "B"}
     '*************************************************************************************************
-    'Event: Form1_Load
+    'Event: Form_Main_Load
     '
     'Purpose:
 
@@ -98,7 +98,7 @@ Public Class Form_Main
     '
     'Param Changes:  
     '*************************************************************************************************
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub Form_Main_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         'Populate title bar with additional version inforamtion
         Label_Version.Text = "Version " & Format(My.Application.Info.Version.Major, "") & "." & Format(My.Application.Info.Version.Minor, "") & "." & Format(My.Application.Info.Version.Build, "")
@@ -1520,10 +1520,6 @@ error_saving:
 
             CheckBox_Force6Byte.Checked = send_force6Byte_state
         End Try
-    End Sub
-
-    Private Sub SerialPort1_()
-
     End Sub
 
     Private Sub CheckBox_VerboseLogging_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox_VerboseLogging.CheckedChanged

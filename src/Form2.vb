@@ -50,7 +50,7 @@ Public Class Form2
         SetControlArrays()
 
         ' populate instrument definitions
-        Dim CurCombo, CurInstrument As Integer
+        Dim CurCombo, CurTrack As Integer
         ' The CA_ arrays are Nothing until SetControlArrays has run, so that call has to come
         ' before this loop. The loop also fills the per-track transpose and instrument boxes,
         ' which relies on NUM_INSTRUMENTS and NUM_TRACKS both being 8.
@@ -100,10 +100,10 @@ Public Class Form2
         Next
 
         ' populate track information
-        For CurInstrument = 0 To NUM_TRACKS - 1
+        For CurTrack = 0 To NUM_TRACKS - 1
             ' Set the info label to indicate no track info, default to track enable
-            CA_Label_TrackInfo(CurInstrument).Text = "<No track data>"
-            CA_CheckBox_TrackEnable(CurInstrument).Checked = True
+            CA_Label_TrackInfo(CurTrack).Text = "<No track data>"
+            CA_CheckBox_TrackEnable(CurTrack).Checked = True
         Next
 
         ' set global channel transpose

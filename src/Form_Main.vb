@@ -238,14 +238,14 @@ error_reading:
 
         ' Eight bytes per line, each shown as hex and as a printable character, with '.' for bytes
         ' outside 32..126.
-        For Each smusic_byte As Byte In SourceData
-            byte_string = HexByte(smusic_byte)
+        For Each source_byte As Byte In SourceData
+            byte_string = HexByte(source_byte)
             chunk_string = chunk_string & byte_string & " "
             'Check for printable character
-            If ((smusic_byte < 32) Or (smusic_byte > 126)) Then
+            If ((source_byte < 32) Or (source_byte > 126)) Then
                 print_string = print_string & "."
             Else
-                print_string = print_string & Chr(smusic_byte)
+                print_string = print_string & Chr(source_byte)
             End If
             line_byte_num = line_byte_num + 1
             dump_cntr = dump_cntr + 1
@@ -305,11 +305,11 @@ error_reading:
         Dim midi_format As UInt16
         Dim numTracks As UInt16
         Dim division As UInt16
-        Dim myLong As UInt32
-        Dim sizeLong As UInt64
+        Dim chunk_id As UInt32
+        Dim chunk_size As UInt64
         Dim delta_time As UInt32
         Dim is_error As Boolean
-        Dim mvarBuffer As Byte
+        Dim midi_command As Byte
 
         Dim current_track As Byte
         Dim event_time As UInt32
@@ -359,10 +359,10 @@ error_reading:
             Else
                 'Get chunk ID
                 chunkHeader = Chr(SourceData(current_offset)) & Chr(SourceData(current_offset + 1)) & Chr(SourceData(current_offset + 2)) & Chr(SourceData(current_offset + 3))
-                ' myLong is the ID read as a number and is used only for the log line.
-                myLong = GetUInteger(SourceData, current_offset)
-                sizeLong = GetUInteger(SourceData, current_offset + 4)
-                ConsolePrint("  Chunk: '" & chunkHeader & "' (0x" & HexLong(myLong) & ")  Legth:" & Format(sizeLong, ""))
+                ' chunk_id is the ID read as a number and is used only for the log line.
+                chunk_id = GetUInteger(SourceData, current_offset)
+                chunk_size = GetUInteger(SourceData, current_offset + 4)
+                ConsolePrint("  Chunk: '" & chunkHeader & "' (0x" & HexLong(chunk_id) & ")  Legth:" & Format(chunk_size, ""))
 
                 current_offset = current_offset + 8
 
@@ -379,7 +379,7 @@ error_reading:
                         ConsolePrint("    Division:" & Format(division, "") & "(PPQN)")
                         ' Skipping by the stated length, not by 6, allows MThd bodies longer than
                         ' the three fields read here.
-                        current_offset = current_offset + sizeLong
+                        current_offset = current_offset + chunk_size
 
 
                     Case "MTrk"
@@ -391,7 +391,7 @@ error_reading:
 
                         ' track_offset marks the first byte after this track's body. The event
                         ' loop stops there.
-                        track_offset = current_offset + sizeLong
+                        track_offset = current_offset + chunk_size
 
                         'Track-specific variables
                         event_time = 0
@@ -418,28 +418,28 @@ error_reading:
 
                             Dim last_midi_command As Byte
                             'Save last command
-                            last_midi_command = mvarBuffer
+                            last_midi_command = midi_command
 
-                            mvarBuffer = SourceData(current_offset)
+                            midi_command = SourceData(current_offset)
                             current_offset = current_offset + 1
 
                             'Check for status byte
-                            If ((mvarBuffer And &H80) <> &H80) Then
-                                mvarBuffer = last_midi_command
+                            If ((midi_command And &H80) <> &H80) Then
+                                midi_command = last_midi_command
                                 current_offset = current_offset - 1
                             End If
 
                             meta_string = "    [DT:0x" & HexLong(delta_time) & ", T:0x" & HexLong(event_time) & "] "
                             ' A SysEx event is a variable-length count followed by that many
                             ' bytes, all skipped.
-                            If ((mvarBuffer And &HFF) = &HF0) Then
+                            If ((midi_command And &HFF) = &HF0) Then
                                 Dim event_length As UInt32
                                 event_length = GetVarLength(SourceData, current_offset)
 
                                 meta_string = meta_string & "SYSEX: Length:0x" & Hex(event_length)
                                 current_offset = current_offset + event_length
 
-                            ElseIf ((mvarBuffer And &HFF) = &HFF) Then
+                            ElseIf ((midi_command And &HFF) = &HFF) Then
                                 Dim metatype As Byte
                                 Dim event_length As UInt32
                                 Dim metadata_string As String
@@ -534,7 +534,7 @@ error_reading:
                                 End Select
                                 current_offset = current_offset + event_length
 
-                            ElseIf ((mvarBuffer And &HF0) = &H80) Then
+                            ElseIf ((midi_command And &HF0) = &H80) Then
                                 'MIDI Standard. Velocity=0 same as note off
                                 Dim note As Byte
                                 Dim vel As Byte
@@ -556,7 +556,7 @@ error_reading:
                                 GLB_num_notes = GLB_num_notes + 1
 
 
-                            ElseIf ((mvarBuffer And &HF0) = &H90) Then
+                            ElseIf ((midi_command And &HF0) = &H90) Then
                                 'MIDI Standard. Note on
                                 Dim note As Byte
                                 Dim vel As Byte
@@ -581,30 +581,30 @@ error_reading:
                                 meta_string = meta_string & "Note On  (" & GLB_notes(GLB_num_notes).note_name & " Vel:" & Format(vel, "") & ")"
                                 GLB_num_notes = GLB_num_notes + 1
 
-                            ElseIf ((mvarBuffer And &HF0) = &HA0) Then
+                            ElseIf ((midi_command And &HF0) = &HA0) Then
                                 'MIDI Standard.  After touch
                                 meta_string = meta_string & "After Touch"
                                 ' Aftertouch, control change and pitch wheel carry two data bytes.
                                 ' Program change and channel pressure carry one.
                                 current_offset = current_offset + 2
 
-                            ElseIf ((mvarBuffer And &HF0) = &HB0) Then
+                            ElseIf ((midi_command And &HF0) = &HB0) Then
                                 'MIDI standard
                                 meta_string = meta_string & "Control Change (Controller:" & Format(SourceData(current_offset), "") & ", Value:" & Format(SourceData(current_offset + 1), "") & ")"
 
                                 current_offset = current_offset + 2
 
-                            ElseIf ((mvarBuffer And &HF0) = &HC0) Then
+                            ElseIf ((midi_command And &HF0) = &HC0) Then
                                 'MIDI standard
                                 meta_string = meta_string & "Program (Patch) Change"
                                 current_offset = current_offset + 1
 
-                            ElseIf ((mvarBuffer And &HF0) = &HD0) Then
+                            ElseIf ((midi_command And &HF0) = &HD0) Then
                                 'MIDI standard
                                 meta_string = meta_string & "Channel Pressure"
                                 current_offset = current_offset + 1
 
-                            ElseIf ((mvarBuffer And &HF0) = &HE0) Then
+                            ElseIf ((midi_command And &HF0) = &HE0) Then
                                 'MIDI standard
                                 meta_string = meta_string & "Pitch Wheel"
                                 current_offset = current_offset + 2
@@ -612,7 +612,7 @@ error_reading:
                             Else
 
                                 ' An unrecognised status consumes only the status byte.
-                                meta_string = meta_string & "Unexpected MTrk status: 0x" & HexByte(mvarBuffer)
+                                meta_string = meta_string & "Unexpected MTrk status: 0x" & HexByte(midi_command)
 
                             End If
 
@@ -685,16 +685,16 @@ error_reading:
         'Length represented in 7 bit chunks, most significant bit first, MSB indicates if byte following it is part of sequence, except for last byte
         Dim current_byte As Byte
         Dim varLength As UInt32
-        Dim bitEnabled As Boolean
+        Dim is_last_byte As Boolean
 
         varLength = 0
-        bitEnabled = False
-        While (bitEnabled = False)
+        is_last_byte = False
+        While (is_last_byte = False)
             current_byte = my_array(index)
             varLength = varLength << 7
             varLength = varLength Or (current_byte And &H7F)
             index = index + 1
-            If ((current_byte And &H80) <> &H80) Then bitEnabled = True
+            If ((current_byte And &H80) <> &H80) Then is_last_byte = True
         End While
         Return varLength
 
@@ -934,7 +934,7 @@ error_reading:
     '*************************************************************************************************
     Public Sub SortNotes()
         'sort array
-        Dim x As NoteTimeComparer = New NoteTimeComparer()
+        Dim time_comparer As NoteTimeComparer = New NoteTimeComparer()
         ' Compacts note-on entries to the front in their original order, then cuts the array to
         ' that count.
         Dim num_valid_notes As Long = 0
@@ -954,7 +954,7 @@ error_reading:
         GLB_num_notes = num_valid_notes
 
         'Sort array
-        Array.Sort(GLB_notes, x)
+        Array.Sort(GLB_notes, time_comparer)
 
     End Sub
 
@@ -1035,11 +1035,11 @@ error_reading:
 
         'Write all the used instrument data using a list of instrument ID codes.  These must be filled in by
         'checking the table for the waveform and envelope data in this program's memory
-        Dim EV_filler As Byte
+        Dim accent_byte As Byte
         Dim meta_string As String
         Dim instrument_cntr As Long
         Dim highest_instrument As Integer
-        Dim event_8bit As UInt16
+        Dim note_word As UInt16
         Dim delta_time As UInt32
         Dim frequency As UInt32
         Dim duration As UInt32
@@ -1117,18 +1117,18 @@ error_reading:
 
 
         'Set all channels to remaining time = 0 (off)
-        For note_cntr = 0 To GLB_max_music_channels - 1
-            channel_on_time(note_cntr) = 0
+        For chan = 0 To GLB_max_music_channels - 1
+            channel_on_time(chan) = 0
         Next
 
         'Make an array with a list of all the notes to play
-        For instrument_cntr = 0 To GetUpper(GLB_notes) - 1
+        For note_cntr = 0 To GetUpper(GLB_notes) - 1
             meta_string = ""
 
             Dim current_instrument As Byte
             Dim skip_note As Boolean
 
-            current_instrument = GLB_notes(instrument_cntr).midi_track
+            current_instrument = GLB_notes(note_cntr).midi_track
 
             ' Skipped notes do not advance normalized_timestamp, so the next included note's delta
             ' also covers the gap they leave.
@@ -1157,7 +1157,7 @@ error_reading:
 
                 'Get duration first.  If the duration is artificially increased, add the correct time to the next note. This is likely because
                 'of loss of durational accuracy caused by a compression edit
-                delta_time = MidiTimeToHydraTime(GLB_notes(instrument_cntr).midi_timestamp) - normalized_timestamp
+                delta_time = MidiTimeToHydraTime(GLB_notes(note_cntr).midi_timestamp) - normalized_timestamp
 
                 ' Deltas must fit in one byte. Time cut off here is not lost, because
                 ' normalized_timestamp only advances by the value written and the next note's
@@ -1196,12 +1196,12 @@ error_reading:
                 Next
 
                 fastest_chan = chan
-                current_note_transposed = GLB_notes(instrument_cntr).midi_note_value
+                current_note_transposed = GLB_notes(note_cntr).midi_note_value
 
                 ' The track transpose is applied first, then the global transpose. Both are
                 ' semitone offsets parsed with Val.
-                If GLB_notes(instrument_cntr).midi_track < 8 Then
-                    combo_item = CType(Form2.CA_ComboBox_Transpose(GLB_notes(instrument_cntr).midi_track).SelectedItem, Form2.ComboItem_S)
+                If GLB_notes(note_cntr).midi_track < 8 Then
+                    combo_item = CType(Form2.CA_ComboBox_Transpose(GLB_notes(note_cntr).midi_track).SelectedItem, Form2.ComboItem_S)
                     current_note_transposed = current_note_transposed + CInt(Val(combo_item.ComboItemName))
                 End If
 
@@ -1218,24 +1218,24 @@ error_reading:
                     current_note_transposed = current_note_transposed - 12
                 End While
 
-                GLB_notes(instrument_cntr).note_freq = NoteToFrequency(current_note_transposed)
+                GLB_notes(note_cntr).note_freq = NoteToFrequency(current_note_transposed)
                 ' The frequency occupies the low 13 bits of the note word, so it is capped at 8191
                 ' Hz. CUInt rounds to the nearest whole hertz.
-                If GLB_notes(instrument_cntr).note_freq > 8191 Then
+                If GLB_notes(note_cntr).note_freq > 8191 Then
                     frequency = 8191
                 Else
-                    frequency = CUInt(GLB_notes(instrument_cntr).note_freq)
+                    frequency = CUInt(GLB_notes(note_cntr).note_freq)
                 End If
 
-                duration = MidiTimeToHydraTime(GLB_notes(instrument_cntr).note_duration)
+                duration = MidiTimeToHydraTime(GLB_notes(note_cntr).note_duration)
 
                 ' A two-byte duration has 15 bits, because bit 15 is the length flag.
                 If (duration > &H7FFFUL) Then
                     duration = &H7FFFUL
                 End If
 
-                If (GLB_notes(instrument_cntr).midi_track < 8) Then
-                    combo_item = CType(Form2.CA_ComboBox_Instrument(GLB_notes(instrument_cntr).midi_track).SelectedItem, Form2.ComboItem_S)
+                If (GLB_notes(note_cntr).midi_track < 8) Then
+                    combo_item = CType(Form2.CA_ComboBox_Instrument(GLB_notes(note_cntr).midi_track).SelectedItem, Form2.ComboItem_S)
                     instrument_mask = CByte(combo_item.ComboItemID)
                 Else
                     instrument_mask = 0
@@ -1257,20 +1257,20 @@ error_reading:
                 ' The channel goes in bits 13..15 and the frequency in bits 0..12, written high
                 ' byte first. For example, channel 2 at 440 Hz gives 0x4000 | 0x1B8 = 0x41B8,
                 ' written as $41, $B8. Only channels below 8 fit in three bits.
-                event_8bit = CUShort(fastest_chan * 8192UI) Or CUShort(frequency And &H1FFFUL)
-                meta_string = meta_string & "$" & HexByte(Math.Round((event_8bit And &HFF00US) / 256)) & ", "
-                meta_string = meta_string & "$" & HexByte(event_8bit And &HFF) & ", "
-                HDMFBinaryData(HDMFBinarySize) = Math.Round((event_8bit And &HFF00US) / 256)
+                note_word = CUShort(fastest_chan * 8192UI) Or CUShort(frequency And &H1FFFUL)
+                meta_string = meta_string & "$" & HexByte(Math.Round((note_word And &HFF00US) / 256)) & ", "
+                meta_string = meta_string & "$" & HexByte(note_word And &HFF) & ", "
+                HDMFBinaryData(HDMFBinarySize) = Math.Round((note_word And &HFF00US) / 256)
                 HDMFBinarySize = HDMFBinarySize + 1
-                HDMFBinaryData(HDMFBinarySize) = event_8bit And &HFF
+                HDMFBinaryData(HDMFBinarySize) = note_word And &HFF
                 HDMFBinarySize = HDMFBinarySize + 1
 
                 'Create accent byte: 2 bits instrument, binary 1 bit splitter (0xX), 5 bits volume
                 'instrument 0, volume 0xD = 00001101 = 0x0D
-                volume_5_bit = CByte(GLB_notes(instrument_cntr).midi_note_velocity >> 3)
-                EV_filler = CByte((volume_5_bit And &HFF) Or (instrument_mask << 5))
-                meta_string = meta_string & "$" & HexByte(EV_filler) & ", "
-                HDMFBinaryData(HDMFBinarySize) = EV_filler
+                volume_5_bit = CByte(GLB_notes(note_cntr).midi_note_velocity >> 3)
+                accent_byte = CByte((volume_5_bit And &HFF) Or (instrument_mask << 5))
+                meta_string = meta_string & "$" & HexByte(accent_byte) & ", "
+                HDMFBinaryData(HDMFBinarySize) = accent_byte
                 HDMFBinarySize = HDMFBinarySize + 1
 
                 ' A duration above 0x7F, or Force 6 Byte Notes, makes the record 6 bytes instead

@@ -505,7 +505,7 @@ error_reading:
                                             ' The tempo is a big-endian 24-bit value. For example,
                                             ' bytes 07 A1 20 give 0x07A120 = 500000 microseconds
                                             ' per quarter note (120 BPM).
-                                            tempo_microseconds_per_quarter_note = tempo_microseconds_per_quarter_note + (CLng(SourceData(current_offset + cntr_long)) << (8 * ((2 - cntr_long))))
+                                            tempo_microseconds_per_quarter_note = tempo_microseconds_per_quarter_note + (CLng(SourceData(current_offset + cntr_long)) << (8 * (2 - cntr_long)))
                                         Next
                                         meta_string = meta_string & "Tempo: " & Format(tempo_microseconds_per_quarter_note, "") & " microsec/quarter note (" & Format(60000000 / (tempo_microseconds_per_quarter_note), "") & " BPM)"
                                         'Adopt first tempo in list
@@ -545,9 +545,9 @@ error_reading:
                                 current_offset = current_offset + 2
 
                                 'This is a note off event. Add the event to the note array
-                                GLB_notes(GLB_num_notes).midi_note_value = CByte(note)
-                                GLB_notes(GLB_num_notes).midi_track = CByte(current_track)
-                                GLB_notes(GLB_num_notes).midi_note_velocity = CByte(vel)
+                                GLB_notes(GLB_num_notes).midi_note_value = note
+                                GLB_notes(GLB_num_notes).midi_track = current_track
+                                GLB_notes(GLB_num_notes).midi_note_velocity = vel
                                 GLB_notes(GLB_num_notes).midi_note_on = False
                                 GLB_notes(GLB_num_notes).midi_timestamp = event_time
                                 GLB_notes(GLB_num_notes).note_name = NoteToName(note)
@@ -565,9 +565,9 @@ error_reading:
 
                                 current_offset = current_offset + 2
 
-                                GLB_notes(GLB_num_notes).midi_note_value = CByte(note)
-                                GLB_notes(GLB_num_notes).midi_track = CByte(current_track)
-                                GLB_notes(GLB_num_notes).midi_note_velocity = CByte(vel)
+                                GLB_notes(GLB_num_notes).midi_note_value = note
+                                GLB_notes(GLB_num_notes).midi_track = current_track
+                                GLB_notes(GLB_num_notes).midi_note_velocity = vel
                                 ' A note on with velocity 0 is recorded as a note off, so pairing
                                 ' treats both forms the same.
                                 If (vel <> 0) Then
@@ -759,7 +759,7 @@ error_reading:
 
         ' Equal temperament about A at note 69: note 69 gives 440 Hz, and note 60 gives about
         ' 261.63 Hz.
-        Answer = 440.0 * CDbl(2 ^ ((CDbl(MIDI_note_value) - 69) / 12))
+        Answer = 440.0 * 2 ^ ((MIDI_note_value - 69) / 12)
 
 
         Return Answer
@@ -1005,7 +1005,6 @@ error_reading:
         'Channel on times for the maximum number of chanels on the hydra are 
         Dim channel_on_time(15) As UInt32
         Dim normalized_timestamp As UInt32
-        Dim fastest_chan As UInt32
         Dim available_channels As Integer
 
         Dim instrument_mask As Byte
@@ -1195,7 +1194,6 @@ error_reading:
 
                 Next
 
-                fastest_chan = chan
                 current_note_transposed = GLB_notes(note_cntr).midi_note_value
 
                 ' The track transpose is applied first, then the global transpose. Both are
@@ -1257,17 +1255,17 @@ error_reading:
                 ' The channel goes in bits 13..15 and the frequency in bits 0..12, written high
                 ' byte first. For example, channel 2 at 440 Hz gives 0x4000 | 0x1B8 = 0x41B8,
                 ' written as $41, $B8. Only channels below 8 fit in three bits.
-                note_word = CUShort(fastest_chan * 8192UI) Or CUShort(frequency And &H1FFFUL)
-                meta_string = meta_string & "$" & HexByte(Math.Round((note_word And &HFF00US) / 256)) & ", "
+                note_word = CUShort(chan * 8192UI) Or CUShort(frequency And &H1FFFUL)
+                meta_string = meta_string & "$" & HexByte((note_word And &HFF00US) / 256) & ", "
                 meta_string = meta_string & "$" & HexByte(note_word And &HFF) & ", "
-                HDMFBinaryData(HDMFBinarySize) = Math.Round((note_word And &HFF00US) / 256)
+                HDMFBinaryData(HDMFBinarySize) = (note_word And &HFF00US) / 256
                 HDMFBinarySize = HDMFBinarySize + 1
                 HDMFBinaryData(HDMFBinarySize) = note_word And &HFF
                 HDMFBinarySize = HDMFBinarySize + 1
 
                 'Create accent byte: 2 bits instrument, binary 1 bit splitter (0xX), 5 bits volume
                 'instrument 0, volume 0xD = 00001101 = 0x0D
-                volume_5_bit = CByte(GLB_notes(note_cntr).midi_note_velocity >> 3)
+                volume_5_bit = GLB_notes(note_cntr).midi_note_velocity >> 3
                 accent_byte = CByte((volume_5_bit And &HFF) Or (instrument_mask << 5))
                 meta_string = meta_string & "$" & HexByte(accent_byte) & ", "
                 HDMFBinaryData(HDMFBinarySize) = accent_byte

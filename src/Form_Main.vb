@@ -322,7 +322,7 @@ error_reading:
         ConsolePrint("Parsing File...")
 
         'Clear the track labels
-        For cntr_long = 0 To 7
+        For cntr_long = 0 To Form2.NUM_TRACKS - 1
             ' Only eight track labels exist on the configuration form, so only tracks 0..7 get
             ' one.
             Form2.CA_Label_TrackInfo(cntr_long).Text = "<No Track Data>"
@@ -397,7 +397,7 @@ error_reading:
                         event_time = 0
                         ' Tracks above 7 are still parsed and their notes recorded. Later stages
                         ' skip them because only eight tracks are configurable.
-                        If (current_track > 7) Then
+                        If (current_track >= Form2.NUM_TRACKS) Then
                             'Don't want to mess with loading instruments from large number of tracks
                             'Will have to figure out how to set up HDMF enable masks and fix Form_Main and the
                             'instrument editor to do this.
@@ -463,7 +463,7 @@ error_reading:
                                         Next
                                         meta_string = meta_string & "Text: " & metadata_string
                                         'Concatenate the text data onto the track info box
-                                        If current_track <= 7 Then
+                                        If current_track < Form2.NUM_TRACKS Then
 
                                             If Form2.CA_Label_TrackInfo(current_track).Text <> "" Then
                                                 Form2.CA_Label_TrackInfo(current_track).Text = Form2.CA_Label_TrackInfo(current_track).Text & " / "
@@ -487,7 +487,7 @@ error_reading:
                                         Next
                                         meta_string = meta_string & "Sequence/Track Name: " & metadata_string
                                         'Concatenate the text data onto the track info box
-                                        If current_track <= 7 Then
+                                        If current_track < Form2.NUM_TRACKS Then
 
                                             If Form2.CA_Label_TrackInfo(current_track).Text <> "" Then
                                                 Form2.CA_Label_TrackInfo(current_track).Text = Form2.CA_Label_TrackInfo(current_track).Text & " / "
@@ -850,7 +850,7 @@ error_reading:
                 note_value = GLB_notes(cntr_long_1).midi_note_value
                 note_track = GLB_notes(cntr_long_1).midi_track
                 ' Only tracks 0..7 are paired. Notes on other tracks keep a duration of 0.
-                If (note_track < 8) Then
+                If (note_track < Form2.NUM_TRACKS) Then
                     cntr_long_2 = cntr_long_1 + 1
                     is_found = False
                     While ((cntr_long_2 < GLB_num_notes) And (is_found = False))
@@ -1058,7 +1058,7 @@ error_reading:
         highest_instrument = 0
         ' The instrument list covers every index from 0 to the highest instrument assigned to an
         ' enabled track, including indexes no track uses.
-        For instrument_cntr = 0 To 7
+        For instrument_cntr = 0 To Form2.NUM_TRACKS - 1
             If Form2.CA_CheckBox_TrackEnable(instrument_cntr).Checked Then
                 current_instrument_track = Val(Form2.CA_ComboBox_Instrument(instrument_cntr).Text)
                 If current_instrument_track > highest_instrument Then
@@ -1104,7 +1104,7 @@ error_reading:
 
         GLB_instrument_list_size = 41
         normalized_timestamp = 0
-        GLB_max_music_channels = 6
+        GLB_max_music_channels = Form2.MAX_CHANNELS
 
 
         'Loop for each music data entry
@@ -1131,7 +1131,7 @@ error_reading:
 
             ' Skipped notes do not advance normalized_timestamp, so the next included note's delta
             ' also covers the gap they leave.
-            If current_instrument > 7 Then
+            If current_instrument >= Form2.NUM_TRACKS Then
                 skip_note = True
             ElseIf (Form2.CA_CheckBox_TrackEnable(current_instrument).Checked = False) Then
                 skip_note = True
@@ -1198,7 +1198,7 @@ error_reading:
 
                 ' The track transpose is applied first, then the global transpose. Both are
                 ' semitone offsets parsed with Val.
-                If GLB_notes(note_cntr).midi_track < 8 Then
+                If GLB_notes(note_cntr).midi_track < Form2.NUM_TRACKS Then
                     combo_item = CType(Form2.CA_ComboBox_Transpose(GLB_notes(note_cntr).midi_track).SelectedItem, Form2.ComboItem_S)
                     current_note_transposed = current_note_transposed + CInt(Val(combo_item.ComboItemName))
                 End If
@@ -1232,7 +1232,7 @@ error_reading:
                     duration = &H7FFFUL
                 End If
 
-                If (GLB_notes(note_cntr).midi_track < 8) Then
+                If (GLB_notes(note_cntr).midi_track < Form2.NUM_TRACKS) Then
                     combo_item = CType(Form2.CA_ComboBox_Instrument(GLB_notes(note_cntr).midi_track).SelectedItem, Form2.ComboItem_S)
                     instrument_mask = CByte(combo_item.ComboItemID)
                 Else
@@ -1456,19 +1456,19 @@ error_saving:
         Try
             SerialPort1.Open()
 
-            SerialPort1.Write(xmit_array_5, 0, 4)
+            SerialPort1.Write(xmit_array_5, 0, MSG_HEADER_SIZE)
             '512 bytes available
-            If ((4 + bytes_to_go) <= 512) Then
+            If ((MSG_HEADER_SIZE + bytes_to_go) <= HANDSHAKE_CHUNK_SIZE) Then
                 GLB_serial_info.tx_index = bytes_to_go
                 SerialPort1.Write(HDMFBinaryData, 0, bytes_to_go)
             Else
-                ' 0x1FC = 508 bytes, so with the 4-byte header the first chunk totals 512.
-                GLB_serial_info.tx_index = &H1FC
+                ' With the header, the first chunk totals 512 bytes.
+                GLB_serial_info.tx_index = HANDSHAKE_CHUNK_SIZE - MSG_HEADER_SIZE
                 SerialPort1.Write(HDMFBinaryData, 0, HANDSHAKE_CHUNK_SIZE - MSG_HEADER_SIZE)
             End If
 
-            ' ReadTimeout is in milliseconds. MAX_NOTES gives a 1000 ms wait for each acknowledgement.
-            SerialPort1.ReadTimeout = MAX_NOTES
+            ' ReadTimeout is in milliseconds, so each acknowledgement is awaited for 1000 ms.
+            SerialPort1.ReadTimeout = 1000
             complete_flag = False
             While (complete_flag = False)
 
@@ -1483,7 +1483,7 @@ error_saving:
                                 ConsolePrint("Send complete.")
                                 complete_flag = True
 
-                            ElseIf bytes_to_go <= 512 Then
+                            ElseIf bytes_to_go <= HANDSHAKE_CHUNK_SIZE Then
                                 SerialPort1.Write(HDMFBinaryData, GLB_serial_info.tx_index, bytes_to_go)
                                 GLB_serial_info.tx_index = GLB_serial_info.tx_index + bytes_to_go
                                 'Determines if the extra stop byte is unsent and transmits it if so
